@@ -10,6 +10,11 @@ Public Class FileMenuTests
         Directory.Delete(Dir, True)
     End Sub
 
+    ' Answers a file dialog by typing the name into its file name box.
+    Private Shared Function Typing(file As String) As Action(Of Form)
+        Return Sub(d) Beside(d, "File name:").Text = file
+    End Function
+
     <Fact>
     Public Sub NewEmptiesTheText()
         Box.Text = "some text"
@@ -22,16 +27,10 @@ Public Class FileMenuTests
         Dim file = Path.Combine(Dir, "note.txt")
         IO.File.WriteAllText(file, "first line" & vbLf & "二行目")
         Box.Text = "before"
-        Click("ファイル", "開く", Sub(d)
-                                    Beside(d, "File name:").Text = file
-                                    Press(d, "Cancel")
-                                End Sub)
+        Click("ファイル", "開く", "Cancel", Typing(file))
         Assert.Equal("before", Box.Text)
 
-        Click("ファイル", "開く", Sub(d)
-                                    Beside(d, "File name:").Text = file
-                                    Press(d, "Open")
-                                End Sub)
+        Click("ファイル", "開く", "Open", Typing(file))
         Assert.Equal({"first line", "二行目"}, Box.Lines)
     End Sub
 
@@ -39,16 +38,10 @@ Public Class FileMenuTests
     Public Sub SaveWritesTheTextToTheNameAsTypedAndCancelWritesNothing()
         Dim file = Path.Combine(Dir, "note")
         Box.Text = "saved text"
-        Click("ファイル", "保存", Sub(d)
-                                    Beside(d, "File name:").Text = file
-                                    Press(d, "Cancel")
-                                End Sub)
+        Click("ファイル", "保存", "Cancel", Typing(file))
         Assert.Empty(Directory.GetFiles(Dir))
 
-        Click("ファイル", "保存", Sub(d)
-                                    Beside(d, "File name:").Text = file
-                                    Press(d, "Save")
-                                End Sub)
+        Click("ファイル", "保存", "Save", Typing(file))
         Assert.Equal({file}, Directory.GetFiles(Dir))
         Assert.Equal("saved text", IO.File.ReadAllText(file))
     End Sub
@@ -99,16 +92,10 @@ Public Class FormatMenuTests
     Public Sub FontChosenBecomesTheTextFontAndCancelKeepsIt()
         Dim before = Box.Font
         Dim pick12 = Sub(d As Form) d.Controls.OfType(Of ListBox)().Single(Function(l) l.Items.Contains("12")).SelectedItem = "12"
-        Click("書式", "字体", Sub(d)
-                                 pick12(d)
-                                 Press(d, "Cancel")
-                             End Sub)
+        Click("書式", "字体", "Cancel", pick12)
         Assert.Equal(before, Box.Font)
 
-        Click("書式", "字体", Sub(d)
-                                 pick12(d)
-                                 Press(d, "OK")
-                             End Sub)
+        Click("書式", "字体", "OK", pick12)
         Assert.Equal(12.0F, Box.Font.Size)
         Assert.Equal(before.Name, Box.Font.Name)
     End Sub
@@ -116,16 +103,11 @@ Public Class FormatMenuTests
     <Fact>
     Public Sub ColourChosenBecomesTheTextColourAndCancelKeepsIt()
         Dim before = Box.ForeColor
-        Click("書式", "文字色", Sub(d)
-                                  Type(Beside(d, "Red:"), "200")
-                                  Press(d, "Cancel")
-                              End Sub)
+        Dim red200 = Sub(d As Form) Type(Beside(d, "Red:"), "200")
+        Click("書式", "文字色", "Cancel", red200)
         Assert.Equal(before, Box.ForeColor)
 
-        Click("書式", "文字色", Sub(d)
-                                  Type(Beside(d, "Red:"), "200")
-                                  Press(d, "OK")
-                              End Sub)
+        Click("書式", "文字色", "OK", red200)
         Assert.Equal(Color.FromArgb(200, 0, 0).ToArgb(), Box.ForeColor.ToArgb())
     End Sub
 End Class

@@ -15,14 +15,17 @@ Public MustInherit Class Form1Test
         Form.Dispose()
     End Sub
 
-    ' Clicks the menu item; answer gets the dialog that the click opens, while it is open.
-    Protected Sub Click(menu As String, item As String, Optional answer As Action(Of Form) = Nothing)
+    ' Clicks the menu item; while the dialog that the click opens is up, fill gets it and then its
+    ' button is pressed.
+    Protected Sub Click(menu As String, item As String, Optional button As String = Nothing, Optional fill As Action(Of Form) = Nothing)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    timer.Stop()
-                                   answer(Application.OpenForms(Application.OpenForms.Count - 1))
+                                   Dim dialog = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   fill(dialog)
+                                   Press(dialog, button)
                                End Sub
-        If answer IsNot Nothing Then timer.Start()
+        If button IsNot Nothing Then timer.Start()
         Ui.Item(Form, menu, item).PerformClick()
         timer.Dispose()
     End Sub
