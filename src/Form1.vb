@@ -10,14 +10,16 @@ Public Class Form1
         ' save filter.
         ofd.Filter = "ELVIVEXファイル(*.koma)|*.koma|テキストファイル(*.txt)|*.txt|htmlファイル(*.html;*.htm)|*.html;*.htm|ドキュメントファイル(*.doc;*.docx)|*.doc;*.docx|すべてのファイル(*.*)|*.*"
         ofd.AddExtension = False
-        ofd.ShowDialog()
+        If ofd.ShowDialog() <> DialogResult.OK Then
+            Return
+        End If
         Try
             ' Every file type is read as plain text, so .html, .doc and .docx files show their raw
             ' contents.
             RichTextBox1.LoadFile(ofd.FileName,
             RichTextBoxStreamType.PlainText)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, ofd.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -28,14 +30,16 @@ Public Class Form1
         ' With AddExtension off, the name is used exactly as typed and no extension from the
         ' selected filter is appended.
         sfd.AddExtension = False
-        sfd.ShowDialog()
+        If sfd.ShowDialog() <> DialogResult.OK Then
+            Return
+        End If
         Try
             ' Only the text is written; font and colour from the 書式 menu belong to the control and
             ' are not saved.
             RichTextBox1.SaveFile(sfd.FileName,
             RichTextBoxStreamType.PlainText)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, sfd.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

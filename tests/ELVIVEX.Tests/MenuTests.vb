@@ -35,11 +35,23 @@ Public Class FileMenuTests
     End Sub
 
     <Fact>
-    Public Sub SaveWritesTheTextToTheNameAsTypedAndCancelWritesNothing()
+    Public Sub SaveWritesTheTextToTheNameAsTypedAndCancelWritesNothingAndAFailureIsShown()
         Dim file = Path.Combine(Dir, "note")
         Box.Text = "saved text"
         Click("ファイル", "保存", "Cancel", Typing(file))
         Assert.Empty(Directory.GetFiles(Dir))
+
+        ' No file can be made in /proc, not even by root; the message box that says so is answered OK.
+        Dim shown As String = Nothing
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    Dim top = Application.OpenForms(Application.OpenForms.Count - 1)
+                                    If top.Controls.OfType(Of Button)().Any(Function(b) b.Text = "OK") Then shown = top.Text : Press(top, "OK")
+                                End Sub
+        answer.Start()
+        Click("ファイル", "保存", "Save", Typing("/proc/note"))
+        answer.Dispose()
+        Assert.Equal("保存", shown)
 
         Click("ファイル", "保存", "Save", Typing(file))
         Assert.Equal({file}, Directory.GetFiles(Dir))
